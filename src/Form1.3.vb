@@ -393,7 +393,11 @@ Partial Public Class Form1
 
         End If
     End Sub
-    Private Sub cal2(ByVal url As String)
+    Friend Sub Getir(ByVal dosya As String)
+        list.Getir(dosya)
+    End Sub
+
+    Friend Sub cal(ByVal url As String)
         If Microsoft.VisualBasic.Right(url, 1) = "*" Then
 
             Dim son As String = Microsoft.VisualBasic.Left(url, url.Length - 1)
@@ -407,7 +411,6 @@ Partial Public Class Form1
         Else
 
             Player.URL = url
-            MsgBox("tester", MsgBoxStyle.Critical)
         End If
     End Sub
 
@@ -484,7 +487,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
-        Form3.Show()
+        Dialog6.Show()
     End Sub
 
     Private Sub CanlıTvToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CanlıTvToolStripMenuItem.Click

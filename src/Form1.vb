@@ -40,6 +40,15 @@ Partial Public Class Form1
 	Dim klist As New Collection
 	Dim cname As New Collection
 	Public ka As String
+	Public oyun, tvicon, mych, fav, Mouse, sb As Boolean
+	Public t1, t2 As Integer
+	Public liste As New Collection
+	Public liste2 As New Collection
+	''' <summary>
+	''' Shared, so the recording class sees the window's values on BackgroundWorker1's thread,
+	''' where the default instance of Form1 is a new form.
+	''' </summary>
+	Public Shared yayin, output As String
 
     ''' <summary>
     ''' Every designer control field is Nothing until InitializeComponent returns. Code placed

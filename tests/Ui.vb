@@ -1,0 +1,105 @@
+Imports System.Threading
+Imports System.Reflection
+
+''' <summary>
+''' Runs each test on one UI thread, where the program's default instances live, as they do in the
+''' program; the program's files go to a fresh folder (current folder, AppData, settings). A modal
+''' window (InputBox, MsgBox, a file dialog) is answered from a timer while it is up, so no test
+''' waits on it.
+''' </summary>
+Module Ui
+    Private ReadOnly isler As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly cevaplar As New Queue(Of Action(Of Form))
+    Public ReadOnly Kok As String = Path.Combine(Path.GetTempPath(), "nortemex-test-" & Guid.NewGuid.ToString("N"))
+    ''' <summary>The texts of each modal window answered, in order.</summary>
+    Public ReadOnly Gorulen As New List(Of String)
+    Private ReadOnly Hazir As Boolean = Kur()
+
+    Private Function Kur() As Boolean
+        Directory.CreateDirectory(Kok)
+        For Each ad In {"guncel.dat", "intro.jpg"}
+            File.Copy(ad, Path.Combine(Kok, ad))
+        Next
+        Environment.CurrentDirectory = Kok
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Kok, "appdata"))
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Kok, "local"))
+        Dim t As New Thread(Sub()
+                                Dim zamanlayici As New Windows.Forms.Timer With {.Interval = 100}
+                                AddHandler zamanlayici.Tick, AddressOf Yanitla
+                                zamanlayici.Start()
+                                For Each i In isler.GetConsumingEnumerable()
+                                    i()
+                                Next
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Return True
+    End Function
+
+    Sub Run(ByVal act As Action)
+        Dim hata As Exception = Nothing
+        Dim bitti As New ManualResetEventSlim
+        isler.Add(Sub()
+                      Try
+                          cevaplar.Clear()
+                          Gorulen.Clear()
+                          If Not F().Visible Then F().Show()
+                          act()
+                      Catch ex As Exception
+                          hata = ex
+                      Finally
+                          bitti.Set()
+                      End Try
+                  End Sub)
+        bitti.Wait()
+        If hata IsNot Nothing Then Throw New Exception(hata.ToString, hata)
+    End Sub
+
+    Function F() As nortemex.Form1
+        Return nortemex.My.MyProject.Forms.Form1
+    End Function
+
+    ''' <summary>The next modal window gets this text in its text box or file name, then OK.</summary>
+    Sub Cevapla(ByVal metin As String)
+        cevaplar.Enqueue(Sub(pencere)
+                             Dim kutu = Denetimler(pencere).FirstOrDefault(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
+                             If kutu IsNot Nothing Then kutu.Text = metin
+                             If pencere.AcceptButton IsNot Nothing Then pencere.AcceptButton.PerformClick() Else pencere.Close()
+                         End Sub)
+    End Sub
+
+    ''' <summary>The next modal window is accepted as it is (OK), or closed.</summary>
+    Sub Kabul()
+        cevaplar.Enqueue(Sub(pencere)
+                             If pencere.AcceptButton IsNot Nothing Then pencere.AcceptButton.PerformClick() Else pencere.Close()
+                         End Sub)
+    End Sub
+
+    Private Sub Yanitla(ByVal sender As Object, ByVal e As EventArgs)
+        Dim pencere = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(p) p.Modal And p.Visible)
+        If pencere Is Nothing OrElse cevaplar.Count = 0 Then Return
+        Dim yazi = pencere.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Gorulen.Add(pencere.Text & "|" & If(yazi IsNot Nothing, yazi.GetValue(pencere), String.Join("|", Denetimler(pencere).Select(Function(c) c.Text))))
+        cevaplar.Dequeue()(pencere)
+    End Sub
+
+    Private Function Denetimler(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Denetimler(x)))
+    End Function
+
+    ''' <summary>Lets the UI thread work until the condition holds, for at most the given seconds.</summary>
+    Function Bekle(ByVal kosul As Func(Of Boolean), Optional ByVal saniye As Double = 10) As Boolean
+        Dim son = DateTime.Now.AddSeconds(saniye)
+        While Not kosul() And DateTime.Now < son
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+        Return kosul()
+    End Function
+
+    ''' <summary>A click on a control, as a person's click raises it.</summary>
+    Sub Tikla(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+End Module
