@@ -431,19 +431,19 @@ L0:
                     MsgBox("Output folder is not set")
                     Exit Sub
                 End If
-                ' Spaces are dropped from the channel name, so "News One" is written as
-                ' "<folder>\NewsOne.flv". Timer2 polls this same path for the size it shows.
-                output = My.Settings.ykayit & "\" & ListView1.Items.Item(t).Text.Trim.Replace(" ", "") & ".flv"
-                Label1.Text = ListView1.Items.Item(t).Text
-                ProgressBar1.Visible = True
-                ProgressBar1.MarqueeAnimationSpeed = 100
-                Timer2.Start()
-                PictureBox6.Visible = True
-                ' RunWorkerAsync throws if the worker is still busy with an earlier run.
-                BackgroundWorker1.RunWorkerAsync()
             Else
 
             End If
+            ' Spaces are dropped from the channel name, so "News One" is written as
+            ' "<folder>\NewsOne.flv". Timer2 polls this same path for the size it shows.
+            output = My.Settings.ykayit & "\" & ListView1.Items.Item(t).Text.Trim.Replace(" ", "") & ".flv"
+            Label1.Text = ListView1.Items.Item(t).Text
+            ProgressBar1.Visible = True
+            ProgressBar1.MarqueeAnimationSpeed = 100
+            Timer2.Start()
+            PictureBox6.Visible = True
+            ' RunWorkerAsync throws if the worker is still busy with an earlier run.
+            BackgroundWorker1.RunWorkerAsync()
 
         Else
 
@@ -575,8 +575,8 @@ L0:
             Dim sw As New StreamWriter(fs, System.Text.Encoding.GetEncoding(28599))
             ' Each favourite is two lines, encrypted name then encrypted address. Readers must
             ' take lines in pairs, with the same key and code page 28599.
-            sw.WriteLine(sifre.sifrele(ListView1.SelectedItems(0).Text, "YOUR_ENCRYPTION_KEY"))
-            sw.WriteLine(sifre.sifrele(ListView2.Items.Item(ind).Text, "YOUR_ENCRYPTION_KEY"))
+            sw.WriteLine(sifre.sifrele(ListView1.SelectedItems(0).Text, "LIST_KEY_PLACEHOLDER"))
+            sw.WriteLine(sifre.sifrele(ListView2.Items.Item(ind).Text, "LIST_KEY_PLACEHOLDER"))
             ' Closing the writer also closes the underlying FileStream.
             sw.Close()
 

@@ -1,6 +1,8 @@
 Imports System.Threading
 Imports System.Reflection
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs each test on one UI thread, where the program's default instances live, as they do in the
 ''' program; the program's files go to a fresh folder (current folder, AppData, settings). A modal
@@ -10,6 +12,9 @@ Imports System.Reflection
 Module Ui
     Private ReadOnly isler As New Concurrent.BlockingCollection(Of Action)
     Private ReadOnly cevaplar As New Queue(Of Action(Of Form))
+    Private ReadOnly hatalar As New List(Of Exception)
+    Private sonPencere As Form
+    Private sayac As Integer
     Public ReadOnly Kok As String = Path.Combine(Path.GetTempPath(), "nortemex-test-" & Guid.NewGuid.ToString("N"))
     ''' <summary>The texts of each modal window answered, in order.</summary>
     Public ReadOnly Gorulen As New List(Of String)
@@ -26,6 +31,7 @@ Module Ui
         Dim t As New Thread(Sub()
                                 Dim zamanlayici As New Windows.Forms.Timer With {.Interval = 100}
                                 AddHandler zamanlayici.Tick, AddressOf Yanitla
+                                AddHandler Application.ThreadException, Sub(s, e) hatalar.Add(e.Exception)
                                 zamanlayici.Start()
                                 For Each i In isler.GetConsumingEnumerable()
                                     i()
@@ -44,8 +50,10 @@ Module Ui
                       Try
                           cevaplar.Clear()
                           Gorulen.Clear()
+                          hatalar.Clear()
                           If Not F().Visible Then F().Show()
                           act()
+                          If hatalar.Count > 0 Then Throw hatalar(0)
                       Catch ex As Exception
                           hata = ex
                       Finally
@@ -78,10 +86,15 @@ Module Ui
 
     Private Sub Yanitla(ByVal sender As Object, ByVal e As EventArgs)
         Dim pencere = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(p) p.Modal And p.Visible)
-        If pencere Is Nothing OrElse cevaplar.Count = 0 Then Return
+        ' A window is answered once it has been up for a few ticks, when it is ready for input.
+        sayac = If(pencere IsNot Nothing And pencere Is sonPencere, sayac + 1, 0)
+        sonPencere = pencere
+        If pencere Is Nothing OrElse cevaplar.Count = 0 OrElse sayac < 3 Then Return
+        sonPencere = Nothing
         Dim yazi = pencere.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Gorulen.Add(pencere.Text & "|" & If(yazi IsNot Nothing, yazi.GetValue(pencere), String.Join("|", Denetimler(pencere).Select(Function(c) c.Text))))
-        cevaplar.Dequeue()(pencere)
+        Dim cevap = cevaplar.Dequeue()
+        pencere.BeginInvoke(Sub() cevap(pencere))
     End Sub
 
     Private Function Denetimler(ByVal c As Control) As IEnumerable(Of Control)
