@@ -140,219 +140,93 @@ Partial Class Form1
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1024, 24)
         Me.MenuStrip1.TabIndex = 0
-        '
-        'ProgramToolStripMenuItem
-        '
         Me.ProgramToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MediaAçToolStripMenuItem, Me.UrlAçToolStripMenuItem, Me.AçılışResmiToolStripMenuItem, Me.VarsayılanAçılışResmiToolStripMenuItem, Me.OtomatikGözAtmaToolStripMenuItem, Me.OtomatikGözAtmaDurdurToolStripMenuItem, Me.YayınKaydetmeDiziniToolStripMenuItem, Me.ManuelGüncellemeToolStripMenuItem, Me.ÇıkışToolStripMenuItem})
         Me.ProgramToolStripMenuItem.Name = "ProgramToolStripMenuItem"
         Me.ProgramToolStripMenuItem.Text = "Program"
-        '
-        'MediaAçToolStripMenuItem
-        '
         Me.MediaAçToolStripMenuItem.Name = "MediaAçToolStripMenuItem"
         Me.MediaAçToolStripMenuItem.Text = "Media Aç"
-        '
-        'UrlAçToolStripMenuItem
-        '
         Me.UrlAçToolStripMenuItem.Name = "UrlAçToolStripMenuItem"
         Me.UrlAçToolStripMenuItem.Text = "Url Aç"
-        '
-        'AçılışResmiToolStripMenuItem
-        '
         Me.AçılışResmiToolStripMenuItem.Name = "AçılışResmiToolStripMenuItem"
         Me.AçılışResmiToolStripMenuItem.Text = "Açılış Resmi"
-        '
-        'VarsayılanAçılışResmiToolStripMenuItem
-        '
         Me.VarsayılanAçılışResmiToolStripMenuItem.Name = "VarsayılanAçılışResmiToolStripMenuItem"
         Me.VarsayılanAçılışResmiToolStripMenuItem.Text = "Varsayılan Açılış Resmi"
-        '
-        'OtomatikGözAtmaToolStripMenuItem
-        '
         Me.OtomatikGözAtmaToolStripMenuItem.Name = "OtomatikGözAtmaToolStripMenuItem"
         Me.OtomatikGözAtmaToolStripMenuItem.Text = "Otomatik Göz Atma"
-        '
-        'OtomatikGözAtmaDurdurToolStripMenuItem
-        '
         Me.OtomatikGözAtmaDurdurToolStripMenuItem.Name = "OtomatikGözAtmaDurdurToolStripMenuItem"
         Me.OtomatikGözAtmaDurdurToolStripMenuItem.Text = "Otomatik Göz Atma Durdur"
-        '
-        'YayınKaydetmeDiziniToolStripMenuItem
-        '
         Me.YayınKaydetmeDiziniToolStripMenuItem.Name = "YayınKaydetmeDiziniToolStripMenuItem"
         Me.YayınKaydetmeDiziniToolStripMenuItem.Text = "Yayın Kaydetme Dizini"
-        '
-        'ManuelGüncellemeToolStripMenuItem
-        '
         Me.ManuelGüncellemeToolStripMenuItem.Name = "ManuelGüncellemeToolStripMenuItem"
         Me.ManuelGüncellemeToolStripMenuItem.Text = "Manuel Güncelleme"
-        '
-        'ÇıkışToolStripMenuItem
-        '
         Me.ÇıkışToolStripMenuItem.Name = "ÇıkışToolStripMenuItem"
         Me.ÇıkışToolStripMenuItem.Text = "Çıkış"
-        '
-        'GörünümToolStripMenuItem
-        '
         Me.GörünümToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ListeToolStripMenuItem, Me.BüyükSimgelerToolStripMenuItem, Me.YazıTipiToolStripMenuItem, Me.YazRengiToolStripMenuItem, Me.VarsayılanYazıTipiToolStripMenuItem, Me.VarsayılanYazıRengiToolStripMenuItem, Me.GenişEkranToolStripMenuItem, Me.TarayıcıAnaSayfaToolStripMenuItem, Me.OyunTamEkranToolStripMenuItem})
         Me.GörünümToolStripMenuItem.Name = "GörünümToolStripMenuItem"
         Me.GörünümToolStripMenuItem.Text = "Görünüm"
-        '
-        'ListeToolStripMenuItem
-        '
         Me.ListeToolStripMenuItem.Name = "ListeToolStripMenuItem"
         Me.ListeToolStripMenuItem.Text = "Liste"
-        '
-        'BüyükSimgelerToolStripMenuItem
-        '
         Me.BüyükSimgelerToolStripMenuItem.Name = "BüyükSimgelerToolStripMenuItem"
         Me.BüyükSimgelerToolStripMenuItem.Text = "Büyük Simgeler"
-        '
-        'YazıTipiToolStripMenuItem
-        '
         Me.YazıTipiToolStripMenuItem.Name = "YazıTipiToolStripMenuItem"
         Me.YazıTipiToolStripMenuItem.Text = "Yazı Tipi"
-        '
-        'YazRengiToolStripMenuItem
-        '
         Me.YazRengiToolStripMenuItem.Name = "YazRengiToolStripMenuItem"
         Me.YazRengiToolStripMenuItem.Text = "Yaz Rengi"
-        '
-        'VarsayılanYazıTipiToolStripMenuItem
-        '
         Me.VarsayılanYazıTipiToolStripMenuItem.Name = "VarsayılanYazıTipiToolStripMenuItem"
         Me.VarsayılanYazıTipiToolStripMenuItem.Text = "Varsayılan Yazı Tipi"
-        '
-        'VarsayılanYazıRengiToolStripMenuItem
-        '
         Me.VarsayılanYazıRengiToolStripMenuItem.Name = "VarsayılanYazıRengiToolStripMenuItem"
         Me.VarsayılanYazıRengiToolStripMenuItem.Text = "Varsayılan Yazı Rengi"
-        '
-        'GenişEkranToolStripMenuItem
-        '
         Me.GenişEkranToolStripMenuItem.Name = "GenişEkranToolStripMenuItem"
         Me.GenişEkranToolStripMenuItem.Text = "Geniş Ekran"
-        '
-        'TarayıcıAnaSayfaToolStripMenuItem
-        '
         Me.TarayıcıAnaSayfaToolStripMenuItem.Name = "TarayıcıAnaSayfaToolStripMenuItem"
         Me.TarayıcıAnaSayfaToolStripMenuItem.Text = "Tarayıcı Ana Sayfa"
-        '
-        'OyunTamEkranToolStripMenuItem
-        '
         Me.OyunTamEkranToolStripMenuItem.Name = "OyunTamEkranToolStripMenuItem"
         Me.OyunTamEkranToolStripMenuItem.Text = "Oyun Tam Ekran"
-        '
-        'TarayıcıToolStripMenuItem
-        '
         Me.TarayıcıToolStripMenuItem.Name = "TarayıcıToolStripMenuItem"
         Me.TarayıcıToolStripMenuItem.Text = "Tarayıcı"
-        '
-        'ProgramlarToolStripMenuItem
-        '
         Me.ProgramlarToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TeletextToolStripMenuItem, Me.TvRehberiToolStripMenuItem, Me.DilÇevirisiToolStripMenuItem, Me.YoutubeToolStripMenuItem, Me.YotubeMp3ÇeviriciToolStripMenuItem, Me.FacebookVideoDownloaderToolStripMenuItem, Me.YazılımİndirToolStripMenuItem})
         Me.ProgramlarToolStripMenuItem.Name = "ProgramlarToolStripMenuItem"
         Me.ProgramlarToolStripMenuItem.Text = "Programlar"
-        '
-        'TeletextToolStripMenuItem
-        '
         Me.TeletextToolStripMenuItem.Name = "TeletextToolStripMenuItem"
         Me.TeletextToolStripMenuItem.Text = "Teletext"
-        '
-        'TvRehberiToolStripMenuItem
-        '
         Me.TvRehberiToolStripMenuItem.Name = "TvRehberiToolStripMenuItem"
         Me.TvRehberiToolStripMenuItem.Text = "Tv Rehberi"
-        '
-        'DilÇevirisiToolStripMenuItem
-        '
         Me.DilÇevirisiToolStripMenuItem.Name = "DilÇevirisiToolStripMenuItem"
         Me.DilÇevirisiToolStripMenuItem.Text = "Dil Çevirisi"
-        '
-        'YoutubeToolStripMenuItem
-        '
         Me.YoutubeToolStripMenuItem.Name = "YoutubeToolStripMenuItem"
         Me.YoutubeToolStripMenuItem.Text = "Youtube"
-        '
-        'YotubeMp3ÇeviriciToolStripMenuItem
-        '
         Me.YotubeMp3ÇeviriciToolStripMenuItem.Name = "YotubeMp3ÇeviriciToolStripMenuItem"
         Me.YotubeMp3ÇeviriciToolStripMenuItem.Text = "Yotube Mp3 Çevirici"
-        '
-        'FacebookVideoDownloaderToolStripMenuItem
-        '
         Me.FacebookVideoDownloaderToolStripMenuItem.Name = "FacebookVideoDownloaderToolStripMenuItem"
         Me.FacebookVideoDownloaderToolStripMenuItem.Text = "Facebook Video Downloader"
-        '
-        'YazılımİndirToolStripMenuItem
-        '
         Me.YazılımİndirToolStripMenuItem.Name = "YazılımİndirToolStripMenuItem"
         Me.YazılımİndirToolStripMenuItem.Text = "Yazılım İndir"
-        '
-        'OyunlarToolStripMenuItem
-        '
         Me.OyunlarToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AngryBirdsRioToolStripMenuItem, Me.MarioToolStripMenuItem, Me.ÖlümMaçıToolStripMenuItem, Me.SnowboardToolStripMenuItem, Me.StreetFighterToolStripMenuItem, Me.RallyToolStripMenuItem, Me.OyunİndirToolStripMenuItem})
         Me.OyunlarToolStripMenuItem.Name = "OyunlarToolStripMenuItem"
         Me.OyunlarToolStripMenuItem.Text = "Oyunlar"
-        '
-        'AngryBirdsRioToolStripMenuItem
-        '
         Me.AngryBirdsRioToolStripMenuItem.Name = "AngryBirdsRioToolStripMenuItem"
         Me.AngryBirdsRioToolStripMenuItem.Text = "Angry Birds Rio"
-        '
-        'MarioToolStripMenuItem
-        '
         Me.MarioToolStripMenuItem.Name = "MarioToolStripMenuItem"
         Me.MarioToolStripMenuItem.Text = "Mario"
-        '
-        'ÖlümMaçıToolStripMenuItem
-        '
         Me.ÖlümMaçıToolStripMenuItem.Name = "ÖlümMaçıToolStripMenuItem"
         Me.ÖlümMaçıToolStripMenuItem.Text = "Ölüm Maçı"
-        '
-        'SnowboardToolStripMenuItem
-        '
         Me.SnowboardToolStripMenuItem.Name = "SnowboardToolStripMenuItem"
         Me.SnowboardToolStripMenuItem.Text = "Snowboard"
-        '
-        'StreetFighterToolStripMenuItem
-        '
         Me.StreetFighterToolStripMenuItem.Name = "StreetFighterToolStripMenuItem"
         Me.StreetFighterToolStripMenuItem.Text = "Street Fighter"
-        '
-        'RallyToolStripMenuItem
-        '
         Me.RallyToolStripMenuItem.Name = "RallyToolStripMenuItem"
         Me.RallyToolStripMenuItem.Text = "Rally"
-        '
-        'OyunİndirToolStripMenuItem
-        '
         Me.OyunİndirToolStripMenuItem.Name = "OyunİndirToolStripMenuItem"
         Me.OyunİndirToolStripMenuItem.Text = "Oyun İndir"
-        '
-        'BağlantılarToolStripMenuItem
-        '
         Me.BağlantılarToolStripMenuItem.Name = "BağlantılarToolStripMenuItem"
         Me.BağlantılarToolStripMenuItem.Text = "Bağlantılar"
-        '
-        'HakkındaToolStripMenuItem
-        '
         Me.HakkındaToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CanlıTvToolStripMenuItem, Me.FacebookSayfamToolStripMenuItem, Me.BeğenToolStripMenuItem})
         Me.HakkındaToolStripMenuItem.Name = "HakkındaToolStripMenuItem"
         Me.HakkındaToolStripMenuItem.Text = "Hakkında"
-        '
-        'CanlıTvToolStripMenuItem
-        '
         Me.CanlıTvToolStripMenuItem.Name = "CanlıTvToolStripMenuItem"
         Me.CanlıTvToolStripMenuItem.Text = "Canlı Tv"
-        '
-        'FacebookSayfamToolStripMenuItem
-        '
         Me.FacebookSayfamToolStripMenuItem.Name = "FacebookSayfamToolStripMenuItem"
         Me.FacebookSayfamToolStripMenuItem.Text = "Facebook Sayfam"
-        '
-        'BeğenToolStripMenuItem
-        '
         Me.BeğenToolStripMenuItem.Name = "BeğenToolStripMenuItem"
         Me.BeğenToolStripMenuItem.Text = "Beğen"
         '
@@ -360,24 +234,12 @@ Partial Class Form1
         '
         Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.YayınıToolStripMenuItem, Me.FavEkle, Me.FavoriSil, Me.KanalıSilToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
-        '
-        'YayınıToolStripMenuItem
-        '
         Me.YayınıToolStripMenuItem.Name = "YayınıToolStripMenuItem"
         Me.YayınıToolStripMenuItem.Text = "Yayını"
-        '
-        'FavEkle
-        '
         Me.FavEkle.Name = "FavEkle"
         Me.FavEkle.Text = "Fav Ekle"
-        '
-        'FavoriSil
-        '
         Me.FavoriSil.Name = "FavoriSil"
         Me.FavoriSil.Text = "Favori Sil"
-        '
-        'KanalıSilToolStripMenuItem
-        '
         Me.KanalıSilToolStripMenuItem.Name = "KanalıSilToolStripMenuItem"
         Me.KanalıSilToolStripMenuItem.Text = "Kanalı Sil"
         '

@@ -11,7 +11,7 @@ Public Class save
     End Sub
 
     Public Sub convert()
-        Baslat("ffmpeg", "-nostdin -loglevel error -y -i """ & Form1.yayin & """ """ & Dosya() & """")
+        Baslat("ffmpeg", "-nostdin -loglevel error -y -i """ & Form1.yayin & """ -ar 44100 """ & Dosya() & """")
     End Sub
 
     ''' <summary>Ends a recording that runs; does nothing when none does.</summary>

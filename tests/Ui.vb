@@ -18,6 +18,8 @@ Module Ui
     Public ReadOnly Kok As String = Path.Combine(Path.GetTempPath(), "nortemex-test-" & Guid.NewGuid.ToString("N"))
     ''' <summary>The texts of each modal window answered, in order.</summary>
     Public ReadOnly Gorulen As New List(Of String)
+    ''' <summary>The region the window showed when it opened.</summary>
+    Public IlkBolge As Object
     Private ReadOnly Hazir As Boolean = Kur()
 
     Private Function Kur() As Boolean
@@ -26,6 +28,8 @@ Module Ui
             File.Copy(ad, Path.Combine(Kok, ad))
         Next
         Environment.CurrentDirectory = Kok
+        ' Mono's file dialogs refuse a file while the folder they start in, the desktop, is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Kok, "appdata"))
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Kok, "local"))
         Dim t As New Thread(Sub()
@@ -51,7 +55,10 @@ Module Ui
                           cevaplar.Clear()
                           Gorulen.Clear()
                           hatalar.Clear()
-                          If Not F().Visible Then F().Show()
+                          If Not F().Visible Then
+                              F().Show()
+                              IlkBolge = F().ComboBox2.SelectedItem
+                          End If
                           act()
                           If hatalar.Count > 0 Then Throw hatalar(0)
                       Catch ex As Exception
@@ -70,18 +77,25 @@ Module Ui
 
     ''' <summary>The next modal window gets this text in its text box or file name, then OK.</summary>
     Sub Cevapla(ByVal metin As String)
-        cevaplar.Enqueue(Sub(pencere)
-                             Dim kutu = Denetimler(pencere).FirstOrDefault(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
-                             If kutu IsNot Nothing Then kutu.Text = metin
-                             If pencere.AcceptButton IsNot Nothing Then pencere.AcceptButton.PerformClick() Else pencere.Close()
-                         End Sub)
+        Sor(Sub(pencere)
+                Dim kutu = Denetimler(pencere).FirstOrDefault(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
+                If kutu IsNot Nothing Then kutu.Text = metin
+                Tamam(pencere)
+            End Sub)
     End Sub
 
     ''' <summary>The next modal window is accepted as it is (OK), or closed.</summary>
     Sub Kabul()
-        cevaplar.Enqueue(Sub(pencere)
-                             If pencere.AcceptButton IsNot Nothing Then pencere.AcceptButton.PerformClick() Else pencere.Close()
-                         End Sub)
+        Sor(AddressOf Tamam)
+    End Sub
+
+    Private Sub Tamam(ByVal pencere As Form)
+        If pencere.AcceptButton IsNot Nothing Then pencere.AcceptButton.PerformClick() Else pencere.Close()
+    End Sub
+
+    ''' <summary>The next modal window is answered by this action.</summary>
+    Sub Sor(ByVal cevap As Action(Of Form))
+        cevaplar.Enqueue(cevap)
     End Sub
 
     Private Sub Yanitla(ByVal sender As Object, ByVal e As EventArgs)
@@ -113,6 +127,20 @@ Module Ui
 
     ''' <summary>A click on a control, as a person's click raises it.</summary>
     Sub Tikla(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Olay(c, "OnClick", EventArgs.Empty)
     End Sub
+
+    ''' <summary>Writes a list file as the program writes them: lines in code page 28599.</summary>
+    Sub Liste(ByVal ad As String, ParamArray ByVal satirlar As String())
+        File.WriteAllText(ad, String.Join(vbCrLf, satirlar), Text.Encoding.GetEncoding(28599))
+    End Sub
+
+    ''' <summary>Calls one of a control's protected On... methods, as a person's action raises it.</summary>
+    Sub Olay(ByVal c As Control, ByVal ad As String, ByVal e As EventArgs)
+        c.GetType.GetMethod(ad, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+    End Sub
+
+    Function Yazilar(ByVal liste As ListView) As IEnumerable(Of String)
+        Return liste.Items.Cast(Of ListViewItem).Select(Function(i) i.Text)
+    End Function
 End Module
