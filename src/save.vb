@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Records the stream in Form1.yayin to the file in Form1.output, as a child process that goes on
-''' until durdur ends it: rtmp streams with rtmpdump, any other stream with ffmpeg. Both read the
-''' shared fields, as they run on BackgroundWorker1's thread.
+''' until durdur ends it: rtmp streams with rtmpdump, any other stream with ffmpeg (its audio at
+''' 44100 Hz, a rate FLV takes). Both read the shared fields, as they run on BackgroundWorker1's thread.
 ''' </summary>
 Public Class save
     Private kayit As Process

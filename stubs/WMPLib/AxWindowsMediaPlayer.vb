@@ -63,11 +63,9 @@ Namespace AxWMPLib
 
     Public Class _WMPOCXEvents_KeyDownEvent
         Public nKeyCode As Short
-        Public nShiftState As Short
 
-        Public Sub New(ByVal nKeyCode As Short, ByVal nShiftState As Short)
+        Public Sub New(ByVal nKeyCode As Short)
             Me.nKeyCode = nKeyCode
-            Me.nShiftState = nShiftState
         End Sub
     End Class
 
@@ -135,7 +133,7 @@ Namespace AxWMPLib
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
-            RaiseEvent KeyDownEvent(Me, New _WMPOCXEvents_KeyDownEvent(CShort(e.KeyValue), CShort(CInt(e.Modifiers) >> 16)))
+            RaiseEvent KeyDownEvent(Me, New _WMPOCXEvents_KeyDownEvent(CShort(e.KeyValue)))
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
