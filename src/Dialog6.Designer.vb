@@ -35,6 +35,7 @@ Partial Class Dialog6
         Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(12, 15)
         Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Station Name"
         '
         'TextBox1
         '
@@ -48,6 +49,7 @@ Partial Class Dialog6
         Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(12, 41)
         Me.Label2.Name = "Label2"
+        Me.Label2.Text = "Station Url"
         '
         'TextBox2
         '
@@ -60,6 +62,7 @@ Partial Class Dialog6
         '
         Me.Button1.Location = New System.Drawing.Point(163, 70)
         Me.Button1.Name = "Button1"
+        Me.Button1.Text = "Add"
         Me.Button1.Size = New System.Drawing.Size(75, 23)
         Me.Button1.TabIndex = 2
         '
@@ -67,6 +70,7 @@ Partial Class Dialog6
         '
         Me.Button2.Location = New System.Drawing.Point(244, 70)
         Me.Button2.Name = "Button2"
+        Me.Button2.Text = "Remove"
         Me.Button2.Size = New System.Drawing.Size(75, 23)
         Me.Button2.TabIndex = 3
         '
@@ -74,6 +78,7 @@ Partial Class Dialog6
         '
         Me.Button3.Location = New System.Drawing.Point(325, 70)
         Me.Button3.Name = "Button3"
+        Me.Button3.Text = "Add Pls"
         Me.Button3.Size = New System.Drawing.Size(75, 23)
         Me.Button3.TabIndex = 4
         '
@@ -96,6 +101,7 @@ Partial Class Dialog6
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "Dialog6"
+        Me.Text = "Add Manuel Channel "
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -91,4 +91,21 @@ Sec:
         End If
     End Sub
 
+    ' Mono raises SelectedIndexChanged for an arrow key before KeyDown, so Mouse is cleared here,
+    ' before both, as ListView1_KeyDown clears it.
+    Private Sub ListView1_PreviewKeyDown(ByVal sender As Object, ByVal e As PreviewKeyDownEventArgs) Handles ListView1.PreviewKeyDown
+        If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Then Mouse = False
+    End Sub
+
+    ' Under Mono a control whose Dock goes back to None keeps its docked window until its bounds
+    ' change, so they are applied again: another value, then its own.
+    Private Sub Yerlesim_DockChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Player.DockChanged, WebBrowser1.DockChanged, WebBrowser2.DockChanged, p7.DockChanged
+        Dim c As Control = sender
+        If c.Dock = DockStyle.None Then
+            Dim sinir As Rectangle = c.Bounds
+            c.Width += 1
+            c.Bounds = sinir
+        End If
+    End Sub
+
 End Class

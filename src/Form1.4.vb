@@ -36,8 +36,8 @@ Partial Public Class Form1
                 Exit Sub
             End If
             ' Assumes Interval is 1000 ms on entry, so a 5 second delay gives 1000 * 5 = 5000 ms.
-            ' The stop handler restores 1000; starting again without stopping multiplies the
-            ' already scaled value, e.g. 5000 * 5 = 25000 ms.
+            ' The stop handler and the end of a run restore 1000; starting again while a run goes
+            ' on multiplies the already scaled value, e.g. 5000 * 5 = 25000 ms.
             Timer1.Interval = Timer1.Interval * delay
             Timer1.Start()
         Else
@@ -57,6 +57,7 @@ L0:
         ' On the last row the run ends and tara returns to 0 rather than wrapping round.
         If tara = ListView1.Items.Count - 1 Then
             Timer1.Enabled = False
+            Timer1.Interval = 1000
             MsgBox("Tamamlandı")
             tara = 0
         Else

@@ -198,6 +198,7 @@ Partial Class Form6
         Me.Controls.Add(Me.CheckBox4)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "Form6"
+        Me.Text = "PLAYLIST"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -60,7 +60,8 @@ Public Class ChannelTests
             Olay(F().ListView1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, satir.Bounds.X + 5, satir.Bounds.Y + 5, 0))
             Assert.Equal("http://stream.example/news.mp3", F().Player.URL)
 
-            Olay(F().ListView1, "OnKeyDown", New KeyEventArgs(Keys.Down))
+            ' Mono raises PreviewKeyDown, then SelectedIndexChanged, then KeyDown.
+            Olay(F().ListView1, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Down))
             F().ListView1.Items(1).Selected = True
             Assert.True(F().WebBrowser2.Visible)
             Assert.False(F().Player.Visible)
@@ -111,11 +112,11 @@ Public Class ChannelTests
             Assert.True(Bekle(Function() Not F().Timer1.Enabled, 8))
             Assert.EndsWith("Tamamlandı", Gorulen.Last)
 
-            F().OtomatikGözAtmaDurdurToolStripMenuItem.PerformClick()
             Cevapla("3")
             F().ListView1.Items(0).Selected = True
             F().OtomatikGözAtmaToolStripMenuItem.PerformClick()
             Assert.True(F().Timer1.Enabled)
+            Assert.Equal(3000, F().Timer1.Interval)
             F().OtomatikGözAtmaDurdurToolStripMenuItem.PerformClick()
             Assert.False(F().Timer1.Enabled)
             Assert.Equal(1000, F().Timer1.Interval)

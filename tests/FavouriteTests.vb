@@ -53,6 +53,10 @@ Public Class FavouriteTests
             Assert.Contains("must not be empty", Gorulen.Last)
             Assert.Equal(2, F().ListView1.Items.Count)
             d.Close()
+            Tikla(F().PictureBox5)
+            d = nortemex.My.MyProject.Forms.Dialog6
+            Assert.Equal({"Add Manuel Channel ", "Station Name", "Station Url", "Add", "Remove", "Add Pls"}, {d.Text, d.Label1.Text, d.Label2.Text, d.Button1.Text, d.Button2.Text, d.Button3.Text})
+            d.Close()
         End Sub)
     End Sub
 End Class

@@ -52,6 +52,7 @@ Public Class PlaylistTests
             p.Close()
             Tikla(F().PictureBox3)
             Assert.Equal(beklenen, nortemex.My.MyProject.Forms.Form6.ListBox1.Items.Cast(Of String))
+            Assert.Equal("PLAYLIST", nortemex.My.MyProject.Forms.Form6.Text)
             nortemex.My.Settings.varsayilanListe = ""
             nortemex.My.MyProject.Forms.Form6.Close()
         End Sub)

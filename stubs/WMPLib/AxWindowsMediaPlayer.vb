@@ -111,6 +111,8 @@ Namespace AxWMPLib
             End Get
             Set(ByVal value As Boolean)
                 tamEkran = value
+                ' Full screen takes the keyboard, as the real control's does.
+                If value Then Focus()
                 Invalidate()
             End Set
         End Property
