@@ -26,7 +26,8 @@ Partial Public Class Form1
         reader.Close()
         For x As Integer = 1 To upd.Count
             dos1 = upd(x).ToString.Split(" ")
-            dos2 = upd2(x).ToString.Split(" ")
+            ' A file the local list does not name yet counts as version 0, so it is downloaded.
+            dos2 = If(x > upd2.Count, {"", "0"}, upd2(x).ToString.Split(" "))
             If CInt(dos1(1)) > CInt(dos2(1)) Then
                 If YerelYolIcinde(dos1(0).Trim) Then
                     dwn.Add(dos1(0).Trim)

@@ -12,7 +12,7 @@ Partial Public Class Form1
         Dim ProcessName As String = LCase(System.IO.Path.GetFileName(Application.ExecutablePath))
         ' Creating the key first makes sure OpenSubKey below finds it even on a machine that never
         ' had it.
-        My.Computer.Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_BROWSER_EMULATION")
+        My.Computer.Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_BROWSER_EMULATION").Close()
         Dim RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_BROWSER_EMULATION", True)
         ' The value is only written when absent, so a value the user set for this executable is
         ' kept.
@@ -24,6 +24,7 @@ Partial Public Class Form1
             RegistryKey.SetValue(ProcessName, 11001, Microsoft.Win32.RegistryValueKind.DWord)
             RegistryKey.Close()
         End If
+        RegKey.Close()
 
         BackgroundWorker2.RunWorkerAsync()
 
@@ -310,7 +311,7 @@ Partial Public Class Form1
             End If
             ' The file is opened in append mode, so each run adds to the earlier output. Every
             ' channel writes its name line, then its link line.
-            fs = New FileStream("c:\users\user\desktop\dosya.txt", FileMode.Append)
+            fs = New FileStream(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & "\dosya.txt", FileMode.Append)
             sw = New StreamWriter(fs)
             sw.Write(item.text & vbCrLf)
 
@@ -454,7 +455,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MediaAçToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MediaAçToolStripMenuItem.Click
-        ofd.ShowDialog()
+        If ofd.ShowDialog <> Windows.Forms.DialogResult.OK Then Return
         ' An empty file name means no file was chosen.
         If ofd.FileName = "" Then Return
         Try
@@ -467,7 +468,7 @@ Partial Public Class Form1
 
     Private Sub AçılışResmiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AçılışResmiToolStripMenuItem.Click
         ofd.Filter = "Resim Dosyaları|*.jpg;*.png"
-        ofd.ShowDialog()
+        If ofd.ShowDialog <> Windows.Forms.DialogResult.OK Then Return
         If ofd.FileName = "" Then
             Return
         Else
@@ -500,7 +501,8 @@ Partial Public Class Form1
         If WebBrowser2.Dock = DockStyle.Fill Then
             t1 = 0
             t2 = 0
-            ' Resetting the form size undoes the maximising done by full screen.
+            ' Restoring the window state and size undoes the maximising done by full screen.
+            Me.WindowState = FormWindowState.Normal
             Me.Size = New System.Drawing.Size(1040, 844)
             WebBrowser2.Visible = False
             ' The browser is hidden and then brought to the front, so it covers the player again

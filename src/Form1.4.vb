@@ -406,7 +406,11 @@ L0:
                 yayin = url
 
                 If yayin.Contains(".asx") Then
-                    yayin = asx(yayin).trim
+                    yayin = If(asx(yayin), "").trim
+                    If yayin = "" Then
+                        MsgBox("Not supported")
+                        Exit Sub
+                    End If
                 End If
 
             ElseIf url.Contains("streamer") Then

@@ -53,22 +53,27 @@ Partial Public Class Form1
     End Sub
 
     Private Sub WC_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles WC.DownloadFileCompleted
-        If dsay < dwn.Count Then
+        ' A failed download ends the update and leaves guncel.dat as it was, so the next start
+        ' tries again.
+        If e.Error Is Nothing AndAlso dsay < dwn.Count Then
             dsay += 1
 
             WC.DownloadFileAsync(New System.Uri(server & dwn(dsay)), dwn(dsay))
+            Exit Sub
         End If
-        Dim fs As New IO.FileStream("guncel.dat", IO.FileMode.Create)
-        Dim yaz As New IO.StreamWriter(fs)
-        Dim say As Integer = 1
-        For Each itm In upd
-            If say = 0 Then
-                yaz.Write(vbCrLf)
-            End If
-            yaz.Write(itm.Trim)
-            say = 0
-        Next
-        yaz.Close()
+        If e.Error Is Nothing Then
+            Dim fs As New IO.FileStream("guncel.dat", IO.FileMode.Create)
+            Dim yaz As New IO.StreamWriter(fs)
+            Dim say As Integer = 1
+            For Each itm In upd
+                If say = 0 Then
+                    yaz.Write(vbCrLf)
+                End If
+                yaz.Write(itm.Trim)
+                say = 0
+            Next
+            yaz.Close()
+        End If
         ComboBox2.Items.Add("")
         ComboBox2.SelectedItem = ""
         ComboBox1.Visible = False
@@ -99,6 +104,15 @@ Partial Public Class Form1
             If ofd.FileName = "" Then
                 Exit Sub
             End If
+            ' Every line is read and decrypted before any list file is deleted.
+            Try
+                For Each satir In IO.File.ReadAllLines(ofd.FileName, System.Text.Encoding.GetEncoding(28599))
+                    sifre.sifrecoz(satir, "UPDATE_KEY_PLACEHOLDER")
+                Next
+            Catch ex As Exception
+                MsgBox("Update file cannot be read", MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
             Try
                 For Each fls In IO.Directory.GetFiles(Application.StartupPath + "\", "*.dat", IO.SearchOption.AllDirectories)
                     If fls.ToString.Contains("guncel") Then
@@ -154,7 +168,7 @@ Partial Public Class Form1
 
     Private Sub kanalyaz(ByVal kadi As String)
         Dim say As Integer = 1
-        Dim fs2 As New IO.FileStream("C:\Users\Developer\Desktop\" & kadi, IO.FileMode.Create)
+        Dim fs2 As New IO.FileStream(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & "\" & kadi, IO.FileMode.Create)
         Dim yaz As New IO.StreamWriter(fs2, System.Text.Encoding.GetEncoding(28599))
 
         For Each itm In klist
@@ -172,6 +186,7 @@ Partial Public Class Form1
         Try
             request = System.Net.WebRequest.Create(url)
             Dim response As System.Net.HttpWebResponse = request.GetResponse
+            response.Close()
 
             Return True
         Catch ex As Exception

@@ -96,7 +96,6 @@ Public Class MainWindowTests
             F().TarayıcıToolStripMenuItem.PerformClick()
             Assert.False(F().WebBrowser2.Visible)
             Assert.Equal(DockStyle.None, F().WebBrowser2.Dock)
-            F().WindowState = FormWindowState.Normal
             F().oyun = False
         End Sub)
     End Sub
@@ -115,6 +114,8 @@ Public Class MainWindowTests
             Assert.Equal("http://stream.example/a.mp3", F().Player.URL)
             Cevapla("")
             F().UrlAçToolStripMenuItem.PerformClick()
+            Sor(Sub(d) d.Close())
+            F().MediaAçToolStripMenuItem.PerformClick()
             Assert.Equal("http://stream.example/a.mp3", F().Player.URL)
         End Sub)
     End Sub
@@ -132,6 +133,8 @@ Public Class MainWindowTests
             Tikla(F().PictureBox2)
             Assert.Equal(resim, F().Player.URL)
             F().VarsayılanAçılışResmiToolStripMenuItem.PerformClick()
+            Sor(Sub(d) d.Close())
+            F().AçılışResmiToolStripMenuItem.PerformClick()
             Assert.Equal("intro.jpg", F().Player.URL)
             nortemex.My.Settings.Reload()
             Assert.Equal("intro.jpg", nortemex.My.Settings.ares)

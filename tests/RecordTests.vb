@@ -32,10 +32,10 @@ Public Class RecordTests
     End Sub
 
     <Fact>
-    Sub Streamer_links_are_recorded_with_rtmpdump_and_web_or_m3u8_links_are_refused()
+    Sub Streamer_links_are_recorded_with_rtmpdump_and_web_m3u8_or_unread_asx_links_are_refused()
         Ui.Run(Sub()
             Liste("germany.dat", "A", "http://p.example/p.swf?streamer=rtmp://localhost:1/app&file=kanal&x=1", "B", "http://p.example/p.swf?streamer=rtmp://localhost:1/app&file=son",
-                  "C", "http://tv.example/c*", "D", "http://a.example/d.m3u8")
+                  "C", "http://tv.example/c*", "D", "http://a.example/d.m3u8", "E", "http://a.example/e.asx")
             F().ComboBox2.SelectedItem = "GERMANY"
             nortemex.My.Settings.ykayit = Kok
             For Each beklenen In {"rtmp://localhost:1/app/kanal", "rtmp://localhost:1/app/son"}
@@ -45,7 +45,7 @@ Public Class RecordTests
                 Assert.True(Bekle(Function() Not F().videortmp And Not F().BackgroundWorker1.IsBusy))
             Next
             Tikla(F().PictureBox6)
-            For i = 2 To 3
+            For i = 2 To 4
                 F().ListView1.Items(i).Selected = True
                 Kabul()
                 F().YayınıToolStripMenuItem.PerformClick()
