@@ -345,21 +345,21 @@ Partial Public Class Form1
         ListView2.Items.Clear()
         ' liste and liste2 are read from index 1 to Count, so they are 1-based. Row n of liste
         ' pairs with row n of liste2.
-        For sayıı = 1 To liste.Count
-            Dim deneme As String = liste.Item(sayıı)
+        For sira = 1 To liste.Count
+            Dim ad As String = liste.Item(sira)
             ' The match is a case-sensitive prefix match. For example, "TR" keeps "TRT 1" but not
             ' "trt 1". Empty text keeps every row.
-            Dim sonuc As String = Microsoft.VisualBasic.Left(deneme, Microsoft.VisualBasic.Len(TextBox1.Text))
+            Dim sonuc As String = Microsoft.VisualBasic.Left(ad, Microsoft.VisualBasic.Len(TextBox1.Text))
             If sonuc = TextBox1.Text Then
                 ' Image index 0 is the TV icon and 1 is the radio icon.
                 If tvicon = True Then
-                    ListView1.Items.Add(deneme, 0)
+                    ListView1.Items.Add(ad, 0)
                 Else
-                    ListView1.Items.Add(deneme, 1)
+                    ListView1.Items.Add(ad, 1)
                 End If
 
                 ' The link is added together with its name, so the two lists stay aligned.
-                ListView2.Items.Add(liste2.Item(sayıı))
+                ListView2.Items.Add(liste2.Item(sira))
             End If
 
         Next
@@ -420,11 +420,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub UrlAçToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UrlAçToolStripMenuItem.Click
-        Dim dd As String = InputBox("Enter stream url:")
-        If String.IsNullOrEmpty(dd) Then
+        Dim url As String = InputBox("Enter stream url:")
+        If String.IsNullOrEmpty(url) Then
             Return
         Else
-            Player.URL = dd
+            Player.URL = url
         End If
     End Sub
 

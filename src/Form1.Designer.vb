@@ -7,7 +7,7 @@ Partial Class Form1
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ımageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents ListView2 As System.Windows.Forms.ListView
@@ -108,7 +108,7 @@ Partial Class Form1
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
         Me.ListView2 = New System.Windows.Forms.ListView()
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
-        Me.ımageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
@@ -291,12 +291,12 @@ Partial Class Form1
         Me.TextBox1.Size = New System.Drawing.Size(240, 20)
         Me.TextBox1.TabIndex = 6
         '
-        'ımageList1
+        'ImageList1
         '
-        Me.ımageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
-        Me.ımageList1.ImageSize = New System.Drawing.Size(16, 16)
-        Me.ımageList1.Images.Add("tv", New System.Drawing.Bitmap(16, 16))
-        Me.ımageList1.Images.Add("radyo", New System.Drawing.Bitmap(16, 16))
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.Images.Add("tv", New System.Drawing.Bitmap(16, 16))
+        Me.ImageList1.Images.Add("radyo", New System.Drawing.Bitmap(16, 16))
         '
         'ColumnHeader1
         '
@@ -310,12 +310,12 @@ Partial Class Form1
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
         Me.ListView1.HideSelection = False
-        Me.ListView1.LargeImageList = Me.ımageList1
+        Me.ListView1.LargeImageList = Me.ImageList1
         Me.ListView1.Location = New System.Drawing.Point(772, 90)
         Me.ListView1.MultiSelect = False
         Me.ListView1.Name = "ListView1"
         Me.ListView1.Size = New System.Drawing.Size(240, 703)
-        Me.ListView1.SmallImageList = Me.ımageList1
+        Me.ListView1.SmallImageList = Me.ImageList1
         Me.ListView1.TabIndex = 7
         Me.ListView1.UseCompatibleStateImageBehavior = False
         Me.ListView1.View = System.Windows.Forms.View.Details

@@ -15,7 +15,7 @@ Partial Public Class Form1
         OLECMDID_OPTICAL_ZOOM = 63
     End Enum
 
-    Private Sub FavoriEkleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FavoriSil.Click
+    Private Sub FavoriSil_Click(sender As Object, e As EventArgs) Handles FavoriSil.Click
         If ListView1.SelectedItems.Count > 0 Then
             Dim kol1 As Collection
             kol1 = New Collection
@@ -36,10 +36,10 @@ Partial Public Class Form1
             Dim fs As New IO.FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Tvm\fav.dat", IO.FileMode.Create)
             Dim yaz As New IO.StreamWriter(fs, System.Text.Encoding.GetEncoding(28599))
             Dim sayi As Integer
-            Dim deg As Integer
-            deg = ListView1.SelectedIndices(0)
+            Dim secilen As Integer
+            secilen = ListView1.SelectedIndices(0)
             For sayi = 1 To kol1.Count
-                If sayi - 1 = deg Then
+                If sayi - 1 = secilen Then
 
                 Else
                     yaz.WriteLine(sifre.sifrele(kol1(sayi).ToString, "LIST_KEY_PLACEHOLDER"))
@@ -127,24 +127,24 @@ Partial Public Class Form1
             End Try
 
             Dim fs As New IO.FileStream(ofd.FileName, IO.FileMode.Open)
-            Dim dosay As New IO.StreamReader(fs, System.Text.Encoding.GetEncoding(28599))
-            Dim kont As String
+            Dim okuyucu As New IO.StreamReader(fs, System.Text.Encoding.GetEncoding(28599))
+            Dim metin As String
             Dim say As Integer
-            While dosay.Peek <> -1
-                kont = dosay.ReadLine
-                kont = sifre.sifrecoz(kont, "UPDATE_KEY_PLACEHOLDER")
-                If kont.Contains(".dat") Then
-                    ka = kont
+            While okuyucu.Peek <> -1
+                metin = okuyucu.ReadLine
+                metin = sifre.sifrecoz(metin, "UPDATE_KEY_PLACEHOLDER")
+                If metin.Contains(".dat") Then
+                    listeDosyasi = metin
                     say = 1
                 Else
-                    Dim hedef As String = GuncellemeYolu(ka)
+                    Dim hedef As String = GuncellemeYolu(listeDosyasi)
                     If hedef IsNot Nothing Then
                         Dim fs2 As New IO.FileStream(hedef, IO.FileMode.Append)
                         Dim yaz As New IO.StreamWriter(fs2, System.Text.Encoding.GetEncoding(28599))
                         If say = 0 Then
                             yaz.Write(vbCrLf)
                         End If
-                        yaz.Write(kont)
+                        yaz.Write(metin)
                         say = 0
                         yaz.Close()
                     End If
@@ -152,7 +152,7 @@ Partial Public Class Form1
 
 
             End While
-            dosay.Close()
+            okuyucu.Close()
             MsgBox("Updated")
         End If
     End Sub
@@ -216,10 +216,10 @@ Partial Public Class Form1
             Dim fs As New IO.FileStream(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Tvm\mych.dat", IO.FileMode.Create)
             Dim yaz As New IO.StreamWriter(fs, System.Text.Encoding.GetEncoding(28599))
             Dim sayi As Integer
-            Dim deg As Integer
-            deg = ListView1.SelectedIndices(0)
+            Dim secilen As Integer
+            secilen = ListView1.SelectedIndices(0)
             For sayi = 1 To kol1.Count
-                If sayi - 1 = deg Then
+                If sayi - 1 = secilen Then
 
                 Else
                     yaz.WriteLine(sifre.sifrele(kol1(sayi).ToString, "LIST_KEY_PLACEHOLDER"))

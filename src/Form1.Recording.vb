@@ -24,7 +24,7 @@ Partial Public Class Form1
     Private Sub OtomatikGözAtmaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtomatikGözAtmaToolStripMenuItem.Click
         ' Non-numeric input, including the empty string returned on Cancel, fails the Integer
         ' conversion and lands on "Wrong value".
-        On Error GoTo L0
+        On Error GoTo YanlisDeger
         Dim delay As Integer = 0
         ListView1.Select()
         If ListView1.SelectedItems.Count > 0 Then
@@ -44,7 +44,7 @@ Partial Public Class Form1
             MsgBox("Choose a channel to start")
         End If
         Exit Sub
-L0:
+YanlisDeger:
         MsgBox("Wrong value")
     End Sub
 
@@ -108,8 +108,8 @@ L0:
     ''' Returns True if a response arrives and False on any error during the request. The Uri and
     ''' the request are built outside Try, so a malformed address throws to the caller.
     ''' </summary>
-    Private Function bak(ByVal url2 As String)
-        Dim uriObj As New Uri(url2)
+    Private Function bak(ByVal url As String)
+        Dim uriObj As New Uri(url)
         Dim theRequest As System.Net.WebRequest
         Dim theResponse As System.Net.WebResponse
         theRequest = WebRequest.Create(uriObj)
@@ -149,7 +149,7 @@ L0:
     End Sub
 
     Private Sub ListeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeToolStripMenuItem.Click
-        ımageList1.ImageSize = New Size(16, 16)
+        ImageList1.ImageSize = New Size(16, 16)
         ListView1.View = View.Details
         My.Settings.liste = True
         My.Settings.Save()
@@ -159,7 +159,7 @@ L0:
     End Sub
 
     Private Sub BüyükSimgelerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BüyükSimgelerToolStripMenuItem.Click
-        ımageList1.ImageSize = New Size(16, 16)
+        ImageList1.ImageSize = New Size(16, 16)
         ListView1.View = View.LargeIcon
         My.Settings.liste = False
         My.Settings.Save()
@@ -375,9 +375,9 @@ L0:
         Label2.Visible = True
 
         If ListView1.SelectedItems.Count > 0 Then
-            ' Row t of ListView2 holds the address for row t of ListView1.
-            Dim t As Integer = ListView1.SelectedIndices(0)
-            Dim url As String = ListView2.Items.Item(t).Text.Trim
+            ' Row rowIndex of ListView2 holds the address for the same row of ListView1.
+            Dim rowIndex As Integer = ListView1.SelectedIndices(0)
+            Dim url As String = ListView2.Items.Item(rowIndex).Text.Trim
 
             If Not url.Contains("streamer") Then
                 If url.Contains("*") Then
@@ -417,15 +417,15 @@ L0:
                 ' Tells the worker to use the rtmp conversion; DoWork clears the flag once that
                 ' call returns.
                 Me.videortmp = True
-                Dim s2 As String()
-                Dim s6 As MatchCollection = System.Text.RegularExpressions.Regex.Matches(url, "streamer=(.+?)&", System.Text.RegularExpressions.RegexOptions.Singleline)
-                Dim s7 As MatchCollection = System.Text.RegularExpressions.Regex.Matches(url, "file=(.+?)&", System.Text.RegularExpressions.RegexOptions.Singleline)
+                Dim parts As String()
+                Dim streamerMatches As MatchCollection = System.Text.RegularExpressions.Regex.Matches(url, "streamer=(.+?)&", System.Text.RegularExpressions.RegexOptions.Singleline)
+                Dim fileMatches As MatchCollection = System.Text.RegularExpressions.Regex.Matches(url, "file=(.+?)&", System.Text.RegularExpressions.RegexOptions.Singleline)
 
-                If s7.Count = 0 Then
-                    s2 = url.Split("="c)
-                    yayin = s6.Item(0).Groups(1).ToString() & "/" & s2(s2.Length - 1).Trim
+                If fileMatches.Count = 0 Then
+                    parts = url.Split("="c)
+                    yayin = streamerMatches.Item(0).Groups(1).ToString() & "/" & parts(parts.Length - 1).Trim
                 Else
-                    yayin = s6.Item(0).Groups(1).ToString & "/" & s7.Item(0).Groups(1).ToString
+                    yayin = streamerMatches.Item(0).Groups(1).ToString & "/" & fileMatches.Item(0).Groups(1).ToString
                 End If
 
                 If My.Settings.ykayit = "" Then
@@ -441,8 +441,8 @@ L0:
             End If
             ' Spaces are dropped from the channel name, so "News One" is written as
             ' "<folder>\NewsOne.flv". Timer2 polls this same path for the size it shows.
-            output = My.Settings.ykayit & "\" & ListView1.Items.Item(t).Text.Trim.Replace(" ", "") & ".flv"
-            Label1.Text = ListView1.Items.Item(t).Text
+            output = My.Settings.ykayit & "\" & ListView1.Items.Item(rowIndex).Text.Trim.Replace(" ", "") & ".flv"
+            Label1.Text = ListView1.Items.Item(rowIndex).Text
             ProgressBar1.Visible = True
             ProgressBar1.MarqueeAnimationSpeed = 100
             Timer2.Start()
@@ -473,8 +473,8 @@ L0:
         Dim url2 As String = url
         Dim client As New WebClient
         Dim code As String = client.DownloadString(url2)
-        Dim m2 As MatchCollection = Regex.Matches(code, "Ref1=(.+?)Ref2", RegexOptions.Singleline)
-        asx = m2.Item(0).Groups(1).ToString
+        Dim m As MatchCollection = Regex.Matches(code, "Ref1=(.+?)Ref2", RegexOptions.Singleline)
+        asx = m.Item(0).Groups(1).ToString
     End Function
 
     Private Sub YayınKaydetmeDiziniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YayınKaydetmeDiziniToolStripMenuItem.Click
@@ -490,11 +490,11 @@ L0:
         ' The file appears only once the worker starts writing, so ticks before that leave the
         ' label unchanged.
         If File.Exists(output) Then
-            Dim File As New FileInfo(output)
+            Dim dosya As New FileInfo(output)
             ' Converts bytes to whole kilobytes, rounded by CLng, so 1,536,000 bytes gives "1,500
             ' KB". The invariant culture keeps the comma separator whatever the user locale, and
             ' the two-digit pattern shows 5 KB as "05 KB".
-            Dim size As String = CLng(File.Length / 1024).ToString("0,0", System.Globalization.CultureInfo.InvariantCulture) & " KB"
+            Dim size As String = CLng(dosya.Length / 1024).ToString("0,0", System.Globalization.CultureInfo.InvariantCulture) & " KB"
             Label2.Text = size
         End If
     End Sub

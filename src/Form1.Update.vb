@@ -5,15 +5,15 @@ Partial Public Class Form1
 
     Private Sub Guncelle()
         If UrlExists(server & "guncel.dat").ToString = False Then Exit Sub
-        On Error GoTo Sec
+        On Error GoTo Cikis
         Dim a As String = server & "guncel.dat"
-        Dim a2 As String
+        Dim icerik As String
         Dim client As New System.Net.WebClient
         Dim dos1() As String
         Dim dos2() As String
-        a2 = client.DownloadString(a)
-        If a2.Contains("tv.dat") = False Then Exit Sub
-        RichTextBox1.Text = a2
+        icerik = client.DownloadString(a)
+        If icerik.Contains("tv.dat") = False Then Exit Sub
+        RichTextBox1.Text = icerik
         For Each dos As String In RichTextBox1.Lines
             upd.Add(dos.Trim)
         Next
@@ -41,7 +41,7 @@ Partial Public Class Form1
 
         WC.DownloadFileAsync(New Uri(server & dwn(dsay)), dwn(dsay))
         Exit Sub
-Sec:
+Cikis:
     End Sub
 
     Private Shared Function YerelYolIcinde(ByVal ad As String) As Boolean

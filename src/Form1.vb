@@ -39,7 +39,7 @@ Partial Public Class Form1
 
 	Dim klist As New Collection
 	Dim cname As New Collection
-	Public ka As String
+	Public listeDosyasi As String
 	Public oyun, tvicon, mych, fav, Mouse, sb As Boolean
 	Public t1, t2 As Integer
 	Public liste As New Collection
