@@ -17,12 +17,10 @@ Partial Public Class Form1
         ' The value is only written when absent, so a value the user set for this executable is
         ' kept.
         If RegKey.GetValue(ProcessName) Is Nothing Then
-            Dim RegistryKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_BROWSER_EMULATION", True)
             ' 11001 selects Internet Explorer 11 rendering for the WebBrowser controls in this
             ' process. It is keyed by the lower-cased executable file name, so a renamed
             ' executable gets a separate entry.
-            RegistryKey.SetValue(ProcessName, 11001, Microsoft.Win32.RegistryValueKind.DWord)
-            RegistryKey.Close()
+            RegKey.SetValue(ProcessName, 11001, Microsoft.Win32.RegistryValueKind.DWord)
         End If
         RegKey.Close()
 
@@ -130,7 +128,6 @@ Partial Public Class Form1
         If e.KeyCode = Keys.F AndAlso e.Control Then
             Call FavEkle.PerformClick()
         End If
-        Dim kontrol As Boolean = False
         Select Case e.KeyCode
 
             ' Arrow keys clear Mouse so SelectedIndexChanged plays the newly selected row. Mouse
@@ -290,24 +287,11 @@ Partial Public Class Form1
             denetle = reader.DownloadString(adres)
 
             If denetle = "1" Then
-                Dim adres2 As String
-                adres2 = "http://files.example/kanal/yeni/y/" & item.Text & ".dat"
-
-                Dim reader2 As System.Net.WebClient
-                Dim denetle2 As String
-                reader2 = New System.Net.WebClient()
-                denetle2 = reader2.DownloadString(adres2)
-                txt = denetle2
+                adres = "http://files.example/kanal/yeni/y/" & item.Text & ".dat"
+                txt = reader.DownloadString(adres)
             Else
-                Dim adres3 As String
-                adres3 = "http://files.example/kanal/yeni/" & item.Text & ".dat"
-
-                Dim reader3 As System.Net.WebClient
-                Dim denetle3 As String
-                reader3 = New System.Net.WebClient()
-                denetle3 = reader3.DownloadString(adres3)
-
-                txt = denetle3 & "*"
+                adres = "http://files.example/kanal/yeni/" & item.Text & ".dat"
+                txt = reader.DownloadString(adres) & "*"
             End If
             ' The file is opened in append mode, so each run adds to the earlier output. Every
             ' channel writes its name line, then its link line.

@@ -99,7 +99,6 @@ Partial Public Class Form1
         WebBrowser1.Visible = False
 
         ofd.Filter = "Update File |*.upd;|All Files (*.*)|*.*"
-        Dim error1 As Boolean = False
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
             If ofd.FileName = "" Then
                 Exit Sub
@@ -115,7 +114,7 @@ Partial Public Class Form1
             End Try
             Try
                 For Each fls In IO.Directory.GetFiles(Application.StartupPath + "\", "*.dat", IO.SearchOption.AllDirectories)
-                    If fls.ToString.Contains("guncel") Then
+                    If fls.Contains("guncel") Then
 
                     Else
                         IO.File.Delete(fls)
@@ -184,7 +183,6 @@ Partial Public Class Form1
         Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
 
         Try
-            request = System.Net.WebRequest.Create(url)
             Dim response As System.Net.HttpWebResponse = request.GetResponse
             response.Close()
 

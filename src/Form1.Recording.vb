@@ -470,9 +470,8 @@ YanlisDeger:
     Private Function asx(ByVal url As String)
         ' Any download or match failure is swallowed and leaves the return value Nothing.
         On Error Resume Next
-        Dim url2 As String = url
         Dim client As New WebClient
-        Dim code As String = client.DownloadString(url2)
+        Dim code As String = client.DownloadString(url)
         Dim m As MatchCollection = Regex.Matches(code, "Ref1=(.+?)Ref2", RegexOptions.Singleline)
         asx = m.Item(0).Groups(1).ToString
     End Function

@@ -4,14 +4,13 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub Guncelle()
-        If UrlExists(server & "guncel.dat").ToString = False Then Exit Sub
+        If UrlExists(server & "guncel.dat") = False Then Exit Sub
         On Error GoTo Cikis
-        Dim a As String = server & "guncel.dat"
         Dim icerik As String
         Dim client As New System.Net.WebClient
         Dim dos1() As String
         Dim dos2() As String
-        icerik = client.DownloadString(a)
+        icerik = client.DownloadString(server & "guncel.dat")
         If icerik.Contains("tv.dat") = False Then Exit Sub
         RichTextBox1.Text = icerik
         For Each dos As String In RichTextBox1.Lines
