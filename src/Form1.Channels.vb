@@ -403,7 +403,7 @@ Partial Public Class Form1
         Form6.Show()
     End Sub
 
-    Private Sub UrlAçToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UrlAçToolStripMenuItem.Click
+    Private Sub UrlAçToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UrlAçToolStripMenuItem.Click
         Dim url As String = InputBox("Enter stream url:")
         If String.IsNullOrEmpty(url) Then
             Return
@@ -416,7 +416,7 @@ Partial Public Class Form1
         End
     End Sub
 
-    Private Sub YazılımİndirToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YazılımİndirToolStripMenuItem.Click
+    Private Sub YazılımİndirToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YazılımİndirToolStripMenuItem.Click
         Process.Start("http://downloads.example")
     End Sub
 
